@@ -145,9 +145,9 @@ Can not complete this operation.", MsgBoxStyle.Critical)
             BtnInstall.Enabled = False
             BtnRemove.Enabled = True
 
-            ' This is an exact string match, so any difference, including trailing text in the
-            ' file, enables Upgrade instead of Repair.
-            If JC_Web_LastVersion <> JC_Local_Installed_Version Then
+            ' Repair writes the site's version with the full package's mark "F"; any other text
+            ' in the file, such as an older version, enables Upgrade instead of Repair.
+            If JC_Web_LastVersion & "F" <> JC_Local_Installed_Version Then
 
                 BtnRepair.Enabled = False
                 BtnUpgrade.Enabled = True

@@ -65,6 +65,22 @@ Public Class FinestraTests
     End Sub
 
     <Fact>
+    Sub DopoInstallazione_RiparaSeStessaVersioneAggiornaSeVecchia()
+        Using F As MainFormFullVerSetup = ApriForm()
+            Assert.True(Funzioni.Repair())
+            AggiornaStato(F)
+            Assert.True(F.BtnRepair.Enabled And F.BtnRemove.Enabled)
+            Assert.False(F.BtnUpgrade.Enabled Or F.BtnInstall.Enabled)
+
+            File.WriteAllText(Path.Combine(JC_Path, "Version.txt"), "2.0F")
+            AggiornaStato(F)
+            Assert.True(F.BtnUpgrade.Enabled And F.BtnRemove.Enabled)
+            Assert.False(F.BtnRepair.Enabled)
+            Funzioni.Uninstall()
+        End Using
+    End Sub
+
+    <Fact>
     Sub CpuId_SediciCifreEsadecimaliSempreUguali()
         Dim Id As String = Funzioni.CpuId()
         Assert.Matches("^[0-9A-F]{16}$", Id)
