@@ -36,7 +36,7 @@ Can not complete this operation.", MsgBoxStyle.Critical)
         AggiornaStato()
 
         ' The lookup is repeated with the installed major version, e.g. SC_Ver "2025.1" gives
-        ' "2025". The buttons keep the state from the first lookup until the next refresh.
+        ' "2025", and the buttons are set again against that version.
         JC_Web_LastVersion = Funzioni.VersioneFullSito(SC_Ver.Split(".")(0))
 
         If JC_Web_LastVersion = "" Then
@@ -45,6 +45,7 @@ Can not complete this operation.", MsgBoxStyle.Critical)
             End
         Else
             Label2.Text = "Juice V" & JC_Web_LastVersion
+            AggiornaStato()
         End If
 
 

@@ -10,9 +10,11 @@ Module Aiuti
     ''' <summary>
     ''' Starts the host stand-in, which writes the host's registry keys and runs until FermaHost.
     ''' </summary>
-    Function AvviaHost() As Process
+    Function AvviaHost(Optional ByVal Versione As String = "2025.1") As Process
+        ' Mono keeps a key read in this process; deleting it makes the next read see the host's.
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\SpaceClaim", False)
         Dim Exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../stubs/SpaceClaim/bin/Debug/net48/SpaceClaim")
-        Dim Info As New ProcessStartInfo(Exe, "2025.1 " & CartellaHost) With {
+        Dim Info As New ProcessStartInfo(Exe, Versione & " " & CartellaHost) With {
             .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True}
         Dim Host As Process = Process.Start(Info)
         Host.StandardOutput.ReadLine()

@@ -76,6 +76,14 @@ Public Class FinestraTests
             AggiornaStato(F)
             Assert.True(F.BtnUpgrade.Enabled And F.BtnRemove.Enabled)
             Assert.False(F.BtnRepair.Enabled)
+
+            ' For a 2024 host the site's version is 2.0: the window opens offering Repair.
+            FermaHost(AvviaHost("2024.1"))
+            Using G As New MainFormFullVerSetup
+                G.Show()
+                Assert.True(G.BtnRepair.Enabled)
+                Assert.False(G.BtnUpgrade.Enabled)
+            End Using
             Funzioni.Uninstall()
         End Using
     End Sub
