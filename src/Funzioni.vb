@@ -219,8 +219,7 @@ Module Funzioni
 
     Public Function Uninstall() As Boolean
         On Error Resume Next
-        Dim Fw As String = JC_Path
-        System.IO.Directory.Delete(Fw, True)
+        System.IO.Directory.Delete(JC_Path, True)
         If Err.Description = "" Then Return True
         Return False
     End Function
