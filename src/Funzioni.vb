@@ -236,12 +236,12 @@ Module Funzioni
             Uninstall()
             Err.Clear()
             MkDir(JC_Path)
-            WC.DownloadFile(URLZip & "../setup/jsetup.exe", IO.Path.Combine(JC_Path + "jsetup" + JC_Web_LastVersion + ".exe"))
-            WC.DownloadFile(URLZip & "juice.zip", IO.Path.Combine(JC_Path & "juice.zip"))
-            ZipFile.ExtractToDirectory(IO.Path.Combine(JC_Path & "juice.zip"), JC_Path)
-            IO.File.WriteAllText(IO.Path.Combine(JC_Path & "Version.txt"), JC_Web_LastVersion & "F")
-            WC.DownloadFile(URLZip & "../setup/jsetup.exe", IO.Path.Combine(JC_Path + "jsetup.exe"))
-            IO.File.Delete(IO.Path.Combine(JC_Path & "juice.zip"))
+            WC.DownloadFile(URLZip & "../setup/jsetup.exe", JC_Path + "jsetup" + JC_Web_LastVersion + ".exe")
+            WC.DownloadFile(URLZip & "juice.zip", JC_Path & "juice.zip")
+            ZipFile.ExtractToDirectory(JC_Path & "juice.zip", JC_Path)
+            IO.File.WriteAllText(JC_Path & "Version.txt", JC_Web_LastVersion & "F")
+            WC.DownloadFile(URLZip & "../setup/jsetup.exe", JC_Path + "jsetup.exe")
+            IO.File.Delete(JC_Path & "juice.zip")
             If Err.Description <> "" Then Return False
             Return True
         Catch ex As Exception
