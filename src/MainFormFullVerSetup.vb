@@ -7,7 +7,7 @@ Public Class MainFormFullVerSetup
         AggiornaStato()
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub MainFormFullVerSetup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' SC_Ver is only read inside AggiornaStato, so this first lookup uses a fixed major
         ' version; AggiornaStato needs a web version to choose between Upgrade and Repair.
